@@ -310,7 +310,7 @@ Class remotesessionlauncher_editcredential
         ' An empty array lets the grid render empty until a query is run. Rebind in
         ' QueryButton_Click reaches this handler with DataSource already set, so the query results
         ' are kept.
-        If RadGrid1.DataSource = Nothing Then
+        If RadGrid1.DataSource Is Nothing Then
             RadGrid1.DataSource = New String() {}
         End If
 

@@ -7,6 +7,7 @@ Namespace ASP
     <System.Runtime.CompilerServices.CompilerGlobalScope()>
     Public Class remotesessionlauncher_editcredential_aspx
         Inherits Global.remotesessionlauncher_editcredential
+        Implements System.Web.SessionState.IRequiresSessionState
 
         ''' <summary>
         ''' Shared across all requests. Set once the dependency list below has been built.

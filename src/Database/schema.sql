@@ -1,0 +1,12 @@
+-- The tables and columns that the data layer's queries use.
+CREATE TABLE SiteLocations (SiteID INTEGER PRIMARY KEY, SiteLocation TEXT NOT NULL);
+CREATE TABLE HostTypes (HostType TEXT PRIMARY KEY);
+CREATE TABLE OperatingSystems (OperatingSystemID INTEGER PRIMARY KEY, OperatingSystem TEXT NOT NULL);
+CREATE TABLE PasswordLists (PasswordListID INTEGER PRIMARY KEY, TreePath TEXT NOT NULL, ImageFileName TEXT NOT NULL, SiteID INTEGER NOT NULL);
+CREATE TABLE PasswordListACL (PasswordListID INTEGER NOT NULL, UserID TEXT NOT NULL);
+CREATE TABLE Passwords (PasswordID INTEGER PRIMARY KEY, PasswordListID INTEGER NOT NULL, Title TEXT NOT NULL, UserName TEXT NOT NULL, Description TEXT NOT NULL DEFAULT '');
+CREATE TABLE RemoteSessionCredentials (CredentialID INTEGER PRIMARY KEY, UserID TEXT NOT NULL, Description TEXT NOT NULL, HostName TEXT NOT NULL DEFAULT '',
+    HostNameExclude TEXT NOT NULL DEFAULT '', SiteID INTEGER NOT NULL DEFAULT 0, HostType TEXT NOT NULL DEFAULT '', OperatingSystem TEXT NOT NULL DEFAULT '',
+    RemoteConnectionType TEXT NOT NULL, PasswordID INTEGER NOT NULL DEFAULT 0, LinkedText TEXT NOT NULL DEFAULT '');
+CREATE TABLE Hosts (HostID INTEGER PRIMARY KEY, HostName TEXT NOT NULL, SiteID INTEGER NOT NULL, HostType TEXT NOT NULL, OperatingSystem TEXT NOT NULL, RemoteConnectionType TEXT NOT NULL);
+CREATE TABLE SystemSettings (CSSStyling TEXT);
