@@ -3,6 +3,37 @@
 ' suite that no registry serves. Full postbacks stand in for the suite's AJAX updates.
 Namespace Telerik.Web.UI
 
+    ''' <summary>
+    ''' A control holding one data item, that the templates instantiated in it bind to.
+    ''' </summary>
+    Public Class DataItemControl
+        Inherits Control
+        Implements INamingContainer, IDataItemContainer
+
+        Public Sub New(ByVal dataItem As Object, ByVal index As Integer)
+            Me.DataItem = dataItem
+            DataItemIndex = index
+        End Sub
+
+        Public ReadOnly Property DataItem As Object Implements IDataItemContainer.DataItem
+        Public ReadOnly Property DataItemIndex As Integer Implements IDataItemContainer.DataItemIndex
+
+        Public ReadOnly Property DisplayIndex As Integer Implements IDataItemContainer.DisplayIndex
+            Get
+                Return DataItemIndex
+            End Get
+        End Property
+
+        ''' <summary>
+        ''' The rows of a data source: a DataTable's, or any list's items.
+        ''' </summary>
+        Friend Shared Function Rows(ByVal dataSource As Object) As IEnumerable
+            If TypeOf dataSource Is ComponentModel.IListSource Then Return CType(dataSource, ComponentModel.IListSource).GetList()
+            Return CType(dataSource, IEnumerable)
+        End Function
+
+    End Class
+
     Public Class RadAjaxPanel
         Inherits WebControl
 

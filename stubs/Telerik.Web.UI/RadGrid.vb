@@ -72,22 +72,11 @@ Namespace Telerik.Web.UI
     ''' One row of the grid, and the data item that its templates bind to.
     ''' </summary>
     Public Class GridItem
-        Inherits Control
-        Implements INamingContainer, IDataItemContainer
+        Inherits DataItemControl
 
         Public Sub New(ByVal dataItem As Object, ByVal index As Integer)
-            Me.DataItem = dataItem
-            DataItemIndex = index
+            MyBase.New(dataItem, index)
         End Sub
-
-        Public ReadOnly Property DataItem As Object Implements IDataItemContainer.DataItem
-        Public ReadOnly Property DataItemIndex As Integer Implements IDataItemContainer.DataItemIndex
-
-        Public ReadOnly Property DisplayIndex As Integer Implements IDataItemContainer.DisplayIndex
-            Get
-                Return DataItemIndex
-            End Get
-        End Property
 
         Protected Overrides Sub Render(writer As HtmlTextWriter)
             writer.RenderBeginTag(HtmlTextWriterTag.Tr)
@@ -135,10 +124,8 @@ Namespace Telerik.Web.UI
             bound = True
             Controls.Clear()
             If DataSource Is Nothing Then Return
-            Dim rows As Object = DataSource
-            If TypeOf rows Is ComponentModel.IListSource Then rows = CType(rows, ComponentModel.IListSource).GetList()
             Dim index As Integer = 0
-            For Each row As Object In CType(rows, IEnumerable)
+            For Each row As Object In DataItemControl.Rows(DataSource)
                 Dim item As New GridItem(row, index)
                 For Each column In VisibleColumns
                     Dim cell As New TableCell()

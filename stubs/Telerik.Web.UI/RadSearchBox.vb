@@ -11,22 +11,11 @@ Namespace Telerik.Web.UI.SearchBox
     End Class
 
     Public Class DropDownItem
-        Inherits Control
-        Implements INamingContainer, IDataItemContainer
+        Inherits DataItemControl
 
         Public Sub New(ByVal dataItem As Object, ByVal index As Integer)
-            Me.DataItem = dataItem
-            DataItemIndex = index
+            MyBase.New(dataItem, index)
         End Sub
-
-        Public ReadOnly Property DataItem As Object Implements IDataItemContainer.DataItem
-        Public ReadOnly Property DataItemIndex As Integer Implements IDataItemContainer.DataItemIndex
-
-        Public ReadOnly Property DisplayIndex As Integer Implements IDataItemContainer.DisplayIndex
-            Get
-                Return DataItemIndex
-            End Get
-        End Property
 
     End Class
 
@@ -86,10 +75,8 @@ Namespace Telerik.Web.UI
             MyBase.OnPreRender(e)
             Controls.Clear()
             If DataSource IsNot Nothing Then
-                Dim rows As Object = DataSource
-                If TypeOf rows Is ComponentModel.IListSource Then rows = CType(rows, ComponentModel.IListSource).GetList()
                 Dim index As Integer = 0
-                For Each row As Object In CType(rows, IEnumerable)
+                For Each row As Object In DataItemControl.Rows(DataSource)
                     Dim item As New SearchBox.DropDownItem(row, index)
                     If DropDownSettings.ItemTemplate IsNot Nothing Then DropDownSettings.ItemTemplate.InstantiateIn(item)
                     Controls.Add(item)
