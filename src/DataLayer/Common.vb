@@ -41,7 +41,7 @@ Namespace Passwordstate
         Friend Shared Function ExecuteQuery(ByVal SQL As String, ByVal ParamArray Values As Object()) As DataTable
 
             Dim dt As New DataTable
-            Using conn As New SqliteConnection(ConfigurationManager.ConnectionStrings("Database").ConnectionString)
+            Using conn As New SqliteConnection(ConnectionString)
                 Using adapter As New SqliteDataAdapter(CreateCommand(conn, SQL, Values))
                     adapter.Fill(dt)
                 End Using
@@ -52,12 +52,18 @@ Namespace Passwordstate
 
         Friend Shared Sub ExecuteNonQuery(ByVal SQL As String, ByVal ParamArray Values As Object())
 
-            Using conn As New SqliteConnection(ConfigurationManager.ConnectionStrings("Database").ConnectionString)
+            Using conn As New SqliteConnection(ConnectionString)
                 conn.Open()
                 CreateCommand(conn, SQL, Values).ExecuteNonQuery()
             End Using
 
         End Sub
+
+        Private Shared ReadOnly Property ConnectionString As String
+            Get
+                Return ConfigurationManager.ConnectionStrings("Database").ConnectionString
+            End Get
+        End Property
 
         Private Shared Function CreateCommand(ByVal conn As SqliteConnection, ByVal SQL As String, ByVal Values As Object()) As SqliteCommand
 

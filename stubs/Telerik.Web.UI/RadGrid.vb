@@ -124,10 +124,11 @@ Namespace Telerik.Web.UI
             bound = True
             Controls.Clear()
             If DataSource Is Nothing Then Return
+            Dim columns = VisibleColumns
             Dim index As Integer = 0
             For Each row As Object In DataItemControl.Rows(DataSource)
                 Dim item As New GridItem(row, index)
-                For Each column In VisibleColumns
+                For Each column In columns
                     Dim cell As New TableCell()
                     cell.ApplyStyle(column.ItemStyle)
                     If column.ItemTemplate IsNot Nothing Then column.ItemTemplate.InstantiateIn(cell)
