@@ -16,4 +16,5 @@ for i in $(seq 1 60); do
     curl -sf -o /dev/null "http://127.0.0.1:8580/logon.aspx" && break
     sleep 1
 done
+curl -sf -o /dev/null "http://127.0.0.1:8580/logon.aspx" || { echo "The site did not start: see .site/mono.log" >&2; bash site/stop.sh; exit 1; }
 echo "Site started: open http://127.0.0.1:8580/logon.aspx?UserID=alice&CredentialID=1&CredentialPasswordID=1&NavFromAdmin=False&RemoteSessionCredentialsPermissions=True"

@@ -391,8 +391,8 @@ Class remotesessionlauncher_editcredential
         Dim blnAlert As Boolean = False
         Dim strPasswordID As String = PasswordID.Text.ToString
         ' A linked password is required unless the connection type is Teamviewer or SQL. Both "0"
-        ' and "" count as none.
-        If strPasswordID = "0" Or strPasswordID = "" Then
+        ' and "" count as none, as does a cleared search box, which is saved as "0" below.
+        If strPasswordID = "0" Or strPasswordID = "" Or RadSearchBox1.Text = "" Then
             If RemoteConnectionType.SelectedValue = "Teamviewer" Or RemoteConnectionType.SelectedValue = "SQL" Then
                 blnAlert = False
             Else

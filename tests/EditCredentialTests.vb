@@ -104,6 +104,11 @@ Public Class EditCredentialTests
         signedOut.Get("/remotesessionlauncher/editcredential.aspx")
         Assert.Equal(HttpStatusCode.Found, signedOut.Status)
         Assert.Equal("/logon.aspx", signedOut.Location)
+        ' Nor are the site's database and assemblies served.
+        For Each path In {"/App_Data/app.db", "/bin/App.dll"}
+            signedOut.Get(path)
+            Assert.Equal(HttpStatusCode.NotFound, signedOut.Status)
+        Next
     End Sub
 
     <Fact>
@@ -185,6 +190,9 @@ Public Class EditCredentialTests
         Assert.Contains("ValidationSummary1.showmessagebox = ""True"";", page.Html)
         Assert.Contains("WebForm_DoPostback(&quot;SaveButton&quot;,&quot;&quot;,null,false,true", page.Tag("SaveButton"))
 
+        ' A cleared search box leaves no link, though the hidden PasswordID still holds one.
+        page.PostBack("SaveButton", "RadSearchBox1", "")
+        Assert.Contains(NoLinkAlert, page.Html)
         page.PostBack("SaveButton", "PasswordID", "", "RadSearchBox1", "")
         Assert.Contains(NoLinkAlert, page.Html)
         page.PostBack("SaveButton", "PasswordID", "0", "RemoteConnectionType", "Telnet")
