@@ -193,7 +193,7 @@ Public Class EditCredentialTests
         ' A cleared search box leaves no link, though the hidden PasswordID still holds one.
         page.PostBack("SaveButton", "RadSearchBox1", "")
         Assert.Contains(NoLinkAlert, page.Html)
-        page.PostBack("SaveButton", "PasswordID", "", "RadSearchBox1", "")
+        page.PostBack("SaveButton", "PasswordID", "", "RadSearchBox1", "Servers\Windows -> administrator")
         Assert.Contains(NoLinkAlert, page.Html)
         page.PostBack("SaveButton", "PasswordID", "0", "RemoteConnectionType", "Telnet")
         Assert.Contains(NoLinkAlert, page.Html)
