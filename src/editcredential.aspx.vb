@@ -40,7 +40,7 @@ Class remotesessionlauncher_editcredential
             ' Coming from admin skips the linked-password check. Otherwise the check reads
             ' PasswordID.Text, which PopulateFields has just filled.
             If Session("NavFromAdmin") = "True" Then
-            ElseIf PasswordID.Text.ToString <> "0" AndAlso QueryIfUserHasPermissions(Session("CredentialPasswordID")) = False Then
+            ElseIf PasswordID.Text <> "0" AndAlso QueryIfUserHasPermissions(Session("CredentialPasswordID")) = False Then
                 ' Disable the Linked Password section, and disabled the Save button
                 LinkToPasswordLabel.Visible = False
                 PasswordRequired.Visible = False
@@ -74,9 +74,9 @@ Class remotesessionlauncher_editcredential
 
     Public Sub QuerySites()
 
-        Dim strSpecifiedHosts(0) As String
-        strSpecifiedHosts(0) = ""
-        Dim dt As DataTable = Passwordstate.SiteLocation.QuerySiteLocations(strSpecifiedHosts)
+        Dim strSpecifiedSites(0) As String
+        strSpecifiedSites(0) = ""
+        Dim dt As DataTable = Passwordstate.SiteLocation.QuerySiteLocations(strSpecifiedSites)
 
         Dim counter As Integer = 0
         For Each dr As DataRow In dt.Rows
@@ -108,7 +108,7 @@ Class remotesessionlauncher_editcredential
     ''' </summary>
     Private Function QueryIfUserHasPermissions(ByVal PasswordID As String) As Boolean
 
-        Dim dt As New DataTable
+        Dim dt As DataTable
         Dim blnReturn As Boolean = False
 
         Dim strSpecifiedPasswords(0) As String
@@ -128,13 +128,10 @@ Class remotesessionlauncher_editcredential
 
     Public Sub PopulateFields()
 
-        Dim strWhere As String = ""
         Dim intCount As Integer = 0
 
-        Dim dt As New DataTable
+        Dim dt As DataTable
         Dim dr As DataRow
-
-        Dim strOperatingSystem As String = ""
 
         If Session("NavFromAdmin") = "True" Then
             dt = Passwordstate.RemoteSessionCredential.QueryRemoteSessionCredentials_Admin(Session("CredentialID"))
@@ -146,7 +143,7 @@ Class remotesessionlauncher_editcredential
         ' after this.
         If dt.Rows.Count = 0 Then
             ' Records the page and method in session before the redirect.
-            System.Web.HttpContext.Current.Session("FunctionCall") = "Page = " & Page.Request.Url.AbsolutePath & ", Method = " & System.Reflection.MethodInfo.GetCurrentMethod.Name.ToString()
+            System.Web.HttpContext.Current.Session("FunctionCall") = "Page = " & Page.Request.Url.AbsolutePath & ", Method = " & System.Reflection.MethodInfo.GetCurrentMethod.Name
             Response.Redirect("/error/recordnotfound.aspx", False)
         Else
 
@@ -169,7 +166,7 @@ Class remotesessionlauncher_editcredential
                         HostTypes.SelectedValue = SplitString(0)
                         HostTypes.SelectedItem.Checked = True
                     Else
-                        For intCount = 0 To SplitString.Count - 1 Step +1
+                        For intCount = 0 To SplitString.Count - 1
                             ' Setting SelectedValue is how each stored value's item is found
                             ' before it is checked. After the loop, SelectedValue is left at the
                             ' last value, and every listed item stays checked.
@@ -189,7 +186,7 @@ Class remotesessionlauncher_editcredential
                         OperatingSystems.SelectedValue = SplitOperatingSystems(0)
                         OperatingSystems.SelectedItem.Checked = True
                     Else
-                        For intCount = 0 To SplitOperatingSystems.Count - 1 Step +1
+                        For intCount = 0 To SplitOperatingSystems.Count - 1
                             OperatingSystems.SelectedValue = SplitOperatingSystems(intCount)
                             OperatingSystems.SelectedItem.Checked = True
                         Next
@@ -232,19 +229,18 @@ Class remotesessionlauncher_editcredential
 
     Public Sub QueryHostTypes()
 
-        Dim strWhere As String = ""
         Dim intCount As Integer = 0
 
-        Dim dt As New DataTable
+        Dim dt As DataTable
         Dim dr As DataRow
 
-        Dim strSpecifiedHosts(0) As String
-        strSpecifiedHosts(0) = ""
-        dt = Passwordstate.HostType.QueryHostTypes(strSpecifiedHosts)
+        Dim strSpecifiedHostTypes(0) As String
+        strSpecifiedHostTypes(0) = ""
+        dt = Passwordstate.HostType.QueryHostTypes(strSpecifiedHostTypes)
 
         ' With no host types in the table, the page redirects to the record-not-found page.
         If dt.Rows.Count = 0 Then
-            System.Web.HttpContext.Current.Session("FunctionCall") = "Page = " & Page.Request.Url.AbsolutePath & ", Method = " & System.Reflection.MethodInfo.GetCurrentMethod.Name.ToString()
+            System.Web.HttpContext.Current.Session("FunctionCall") = "Page = " & Page.Request.Url.AbsolutePath & ", Method = " & System.Reflection.MethodInfo.GetCurrentMethod.Name
             Response.Redirect("/error/recordnotfound.aspx", False)
         Else
 
@@ -264,20 +260,16 @@ Class remotesessionlauncher_editcredential
 
     Public Sub QueryOperatingSystems()
 
-        Dim strWhere As String = ""
         Dim intCount As Integer = 0
 
-        Dim dt As New DataTable
+        Dim dt As DataTable
         Dim dr As DataRow
-
-        Dim strSortOrder As String = ""
-        Dim strSortBy As String = ""
 
         dt = Passwordstate.OperatingSystem.QueryOperatingSystems("", "")
         Dim CurrentOS As String = ""
 
         If dt.Rows.Count = 0 Then
-            System.Web.HttpContext.Current.Session("FunctionCall") = "Page = " & Page.Request.Url.AbsolutePath & ", Method = " & System.Reflection.MethodInfo.GetCurrentMethod.Name.ToString()
+            System.Web.HttpContext.Current.Session("FunctionCall") = "Page = " & Page.Request.Url.AbsolutePath & ", Method = " & System.Reflection.MethodInfo.GetCurrentMethod.Name
             Response.Redirect("/error/recordnotfound.aspx", False)
         Else
 
@@ -389,7 +381,7 @@ Class remotesessionlauncher_editcredential
     Protected Sub SaveButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SaveButton.Click
 
         Dim blnAlert As Boolean = False
-        Dim strPasswordID As String = PasswordID.Text.ToString
+        Dim strPasswordID As String = PasswordID.Text
         ' A linked password is required unless the connection type is Teamviewer or SQL. Both "0"
         ' and "" count as none, as does a cleared search box, which is saved as "0" below.
         If strPasswordID = "0" Or strPasswordID = "" Or RadSearchBox1.Text = "" Then

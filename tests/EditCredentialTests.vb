@@ -1,7 +1,7 @@
 Imports System.Net
 
 ''' <summary>
-''' The page's jobs and the rules they rest on, driven over HTTP against the site that
+''' What the page does and the rules it rests on, driven over HTTP against the site that
 ''' site/start.sh starts on the sample data (src/Database/sample.sql).
 ''' </summary>
 Public Class EditCredentialTests
