@@ -311,8 +311,8 @@ Namespace ASP
         End Function
 
         ''' <summary>
-        ''' Hidden the same way. The whole div, icon and text are absent from the response unless
-        ''' the code-behind makes it visible.
+        ''' Visible = False: the whole div, icon and text are absent from the response unless the
+        ''' code-behind makes it visible.
         ''' </summary>
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControlPermissionsAlert() As HtmlGenericControl
